@@ -62,12 +62,12 @@ Public Class frmChangeFlight
         txtDepartureAirport.Text = aRecordSet("DepartureAirport").Value
         ' The picker keeps only the date part, so the hour and minute go into their own boxes and
         ' are joined back on save.
-        dataDeparture.Text = CStr(TempDepartureDateTime)
+        dataDeparture.Value = TempDepartureDateTime
         txtDepartureHour.Text = CStr(TempDepartureDateTime.Hour)
         txtDepartureMinute.Text = CStr(TempDepartureDateTime.Minute)
         txtDepartureFuel.Text = aRecordSet("DepartureFuel").Value
         txtArrivalAirport.Text = aRecordSet("ArrivalAirport").Value
-        dataArrival.Text = CStr(TempArrivalDateTime)
+        dataArrival.Value = TempArrivalDateTime
         txtArrivalHour.Text = CStr(TempArrivalDateTime.Hour)
         txtArrivalMinute.Text = CStr(TempArrivalDateTime.Minute)
         txtArrivalFuel.Text = aRecordSet("ArrivalFuel").Value
