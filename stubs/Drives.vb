@@ -6,7 +6,6 @@ Friend Module Drives
     Friend Function MapPath(ByVal windowsPath As String) As String
         Dim root As String = Environment.GetEnvironmentVariable("FSLOGBOOK_DRIVES")
         If String.IsNullOrEmpty(root) Then root = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile)
-        If windowsPath.Length < 2 OrElse windowsPath(1) <> ":"c Then Return windowsPath
         Dim parts As New List(Of String) From {root, windowsPath.Substring(0, 1)}
         parts.AddRange(windowsPath.Substring(2).Split(New Char() {"\"c}, StringSplitOptions.RemoveEmptyEntries))
         Return Path.Combine(parts.ToArray())

@@ -13,7 +13,7 @@ Public Class Recordset
     Private Position As Integer
 
     ' The cursor and lock types are the forms' 3, 3: static and optimistic.
-    Public Sub Open(ByVal source As String, ByVal activeConnection As Connection, Optional ByVal cursorType As Integer = 3, Optional ByVal lockType As Integer = 3)
+    Public Sub Open(ByVal source As String, ByVal activeConnection As Connection, ByVal cursorType As Integer, ByVal lockType As Integer)
         Me.ActiveConnection = activeConnection
         Using command As New SqliteCommand(source, activeConnection.Database), reader As SqliteDataReader = command.ExecuteReader()
             If reader.FieldCount > 0 Then Table = CStr(reader.GetSchemaTable().Rows(0)("BaseTableName"))
@@ -27,7 +27,6 @@ Public Class Recordset
                 Rows.Add(values)
             End While
         End Using
-        Position = 0
     End Sub
 
     Public ReadOnly Property EOF() As Boolean

@@ -9,8 +9,7 @@ Public Class ChangeFlightTest
         Query("INSERT INTO Aircrafts VALUES ('Cessna 172', 'Cessna', 1, 'Propeller'), ('Boeing 737', 'Boeing', 2, 'Jet')")
         AddFlight(1, "VFR", "40", #12/2/2026 9:00:00 AM#, "35", #12/2/2026 10:00:00 AM#)
         AddFlight(2, "IFR", "9000", #12/14/2026 10:00:00 PM#, "1200.5", #12/15/2026 6:45:00 AM#)
-        Click(Forms.frmFSLogbook.picLogbook)
-        Dim grid As DataGridView = Forms.frmLogBook.DataGridView1
+        Dim grid As DataGridView = OpenLogBook().DataGridView1
         grid.CurrentCell = grid.Item(2, 1)
         GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {New DataGridViewCellEventArgs(2, 1)})
         Return Forms.frmChangeFlight

@@ -1,12 +1,6 @@
 Public Class LogBookTest
     Inherits ProgramTest
 
-    Private Function OpenLogBook() As FS_Logbook.frmLogBook
-        Forms.frmFSLogbook.Show()
-        Click(Forms.frmFSLogbook.picLogbook)
-        Return Forms.frmLogBook
-    End Function
-
     Private Shared Function Cells(ByVal grid As DataGridView, ByVal column As String) As IEnumerable(Of String)
         Return Enumerable.Range(0, grid.RowCount).Select(Function(row) CStr(grid.Item(column, row).Value))
     End Function

@@ -2,9 +2,7 @@ Public Class NewFlightTest
     Inherits ProgramTest
 
     Private Function OpenNewFlight() As FS_Logbook.frmNewFlight
-        Forms.frmFSLogbook.Show()
-        Click(Forms.frmFSLogbook.picLogbook)
-        Click(Forms.frmLogBook.picNewLog)
+        Click(OpenLogBook().picNewLog)
         Return Forms.frmNewFlight
     End Function
 

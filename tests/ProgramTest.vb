@@ -39,6 +39,13 @@ Public MustInherit Class ProgramTest
         Next
     End Sub
 
+    ' The main window, then its Logbook picture.
+    Friend Function OpenLogBook() As FS_Logbook.frmLogBook
+        Forms.frmFSLogbook.Show()
+        Click(Forms.frmFSLogbook.picLogbook)
+        Return Forms.frmLogBook
+    End Function
+
     ' A user's click on a picture, label or button.
     Protected Shared Sub Click(ByVal control As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, New Object() {EventArgs.Empty})
