@@ -94,7 +94,7 @@ Public Class frmChangeFlight
 #Region "CmdSaveChanges | Click"
     ''' <summary>
     ''' Checks every field before stopping, so all problem fields are coloured at once. Red marks an
-    ''' empty field and green an out-of-range hour or minute.
+    ''' empty field and green an out-of-range hour or minute, or one that is not one or two digits.
     ''' </summary>
     Private Sub cmdSaveChanges_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveChanges.Click
 
@@ -147,7 +147,7 @@ Public Class frmChangeFlight
             TempTestValues = 1
             txtDepartureHour.BackColor = Color.Red
 
-        ElseIf CDbl(txtDepartureHour.Text) < 0 Or CDbl(txtDepartureHour.Text) > 23 Then
+        ElseIf Not (txtDepartureHour.Text Like "#" Or txtDepartureHour.Text Like "##") OrElse (CDbl(txtDepartureHour.Text) < 0 Or CDbl(txtDepartureHour.Text) > 23) Then
 
             MsgBox("Departure Hour must be between 00 and 23", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
             TempTestValues2 = 1
@@ -164,7 +164,7 @@ Public Class frmChangeFlight
             TempTestValues = 1
             txtDepartureMinute.BackColor = Color.Red
 
-        ElseIf CDbl(txtDepartureMinute.Text) < 0 Or CDbl(txtDepartureMinute.Text) > 59 Then
+        ElseIf Not (txtDepartureMinute.Text Like "#" Or txtDepartureMinute.Text Like "##") OrElse (CDbl(txtDepartureMinute.Text) < 0 Or CDbl(txtDepartureMinute.Text) > 59) Then
 
             MsgBox("Departure Minute must be between 00 and 59", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
             TempTestValues2 = 1
@@ -203,7 +203,7 @@ Public Class frmChangeFlight
             TempTestValues = 1
             txtArrivalHour.BackColor = Color.Red
 
-        ElseIf CDbl(txtArrivalHour.Text) < 0 Or CDbl(txtArrivalHour.Text) > 23 Then
+        ElseIf Not (txtArrivalHour.Text Like "#" Or txtArrivalHour.Text Like "##") OrElse (CDbl(txtArrivalHour.Text) < 0 Or CDbl(txtArrivalHour.Text) > 23) Then
 
             MsgBox("Arrival Hour must be between 00 and 23", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
             TempTestValues2 = 1
@@ -220,7 +220,7 @@ Public Class frmChangeFlight
             TempTestValues = 1
             txtArrivalMinute.BackColor = Color.Red
 
-        ElseIf CDbl(txtArrivalMinute.Text) < 0 Or CDbl(txtArrivalMinute.Text) > 59 Then
+        ElseIf Not (txtArrivalMinute.Text Like "#" Or txtArrivalMinute.Text Like "##") OrElse (CDbl(txtArrivalMinute.Text) < 0 Or CDbl(txtArrivalMinute.Text) > 59) Then
 
             MsgBox("Arrival Minute must be between 00 and 59", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
             TempTestValues2 = 1
@@ -278,6 +278,7 @@ Public Class frmChangeFlight
 
         '-> Closing the connections
         aRecordSet.Close()
+        aConnection.Close()
 
         '-> Move to the frmLogBook and change the click message
         frmLogBook.lblClickHereToUpdate.Visible = True

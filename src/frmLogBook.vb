@@ -61,10 +61,10 @@ Public Class frmLogBook
         Dim Cow As Object = 0
         Dim DateTime1 As Date
         Dim DateTime2 As Date
-        Dim TotalIFRTime, TotalVFRIFRTime
+        Dim TotalIFRTime As Object = TimeSpan.Zero, TotalVFRIFRTime
         Dim TotalVFRTime2
         Dim TotalIFRtime2 As Object = 0
-        Dim TotalVFRIFRTime2
+        Dim TotalVFRIFRTime2 As Object = TimeSpan.Zero
 
         DataCon.Open("Provider = Microsoft.Jet.OLEDB.4.0; Data Source = C:\FS Logbook\FSLogbook.mdb")
         ' 3, 3 are adOpenStatic and adLockOptimistic.
@@ -83,6 +83,8 @@ Public Class frmLogBook
         ' With no records the totals boxes are never written and keep their previous text.
         If ObjRS.EOF Then
 
+            ObjRS.Close()
+            DataCon.Close()
             Return
 
         End If
@@ -154,6 +156,9 @@ Public Class frmLogBook
             Cow = Cow + 1
 
         Loop Until ObjRS.EOF
+
+        ObjRS.Close()
+        DataCon.Close()
 
         ' One landing is counted for each logged flight.
         txtTotalLandings.Text = Cow

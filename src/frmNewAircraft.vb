@@ -56,12 +56,14 @@ Public Class frmNewAircraft
         RS2.Open("SELECT Name FROM Aircrafts WHERE Name = '" & Replace(txtAircraft.Text, "'", "''") & "'", Cone, 3, 3)
         If RS2.EOF = False Then
             MsgBox("Aircraft already exist!", MsgBoxStyle.Critical, "FS Logbook Assitent")
+            Cone.Close()
             Exit Sub
         End If
 
         ' Doubled quotes keep each SQL literal closed when a value contains an apostrophe.
         RS.Open("INSERT INTO Aircrafts (Name, Manufacture, NumberofEngine, EngineType) " & _
                 "VALUES ('" & Replace(txtAircraft.Text, "'", "''") & "','" & Replace(txtManufacturer.Text, "'", "''") & "','" & Replace(cboNumberofEngines.Text, "'", "''") & "','" & Replace(cboEngineType.Text, "'", "''") & "');", Cone, 3, 3)
+        Cone.Close()
 
         ' Closing raises FormClosing, which shows frmFSLogbook again.
         Me.Close()

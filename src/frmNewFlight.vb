@@ -42,9 +42,10 @@ Public Class frmNewFlight
             AdFormMsgBox = 1
             txtDepartureHour.BackColor = Color.Red
         Else
-            ' The blank check runs first, so CDbl only sees non-empty text. Green marks an
-            ' out-of-range time and red marks a blank field.
-            If CDbl(txtDepartureHour.Text) < 0 Or CDbl(txtDepartureHour.Text) > 23 Then
+            ' The blank check runs first, and text that is not one or two digits is out of range,
+            ' so CDbl only sees a whole number. Green marks an out-of-range time and red marks a
+            ' blank field.
+            If Not (txtDepartureHour.Text Like "#" Or txtDepartureHour.Text Like "##") OrElse (CDbl(txtDepartureHour.Text) < 0 Or CDbl(txtDepartureHour.Text) > 23) Then
                 MsgBox("Departure Hour must be between 00 and 23", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
                 TimeCheck = 1
                 txtDepartureHour.BackColor = Color.Green
@@ -57,7 +58,7 @@ Public Class frmNewFlight
             AdFormMsgBox = 1
             txtDepartureMinute.BackColor = Color.Red
         Else
-            If CDbl(txtDepartureMinute.Text) < 0 Or CDbl(txtDepartureMinute.Text) > 59 Then
+            If Not (txtDepartureMinute.Text Like "#" Or txtDepartureMinute.Text Like "##") OrElse (CDbl(txtDepartureMinute.Text) < 0 Or CDbl(txtDepartureMinute.Text) > 59) Then
                 MsgBox("Departure Minute must be between 00 and 59", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
                 TimeCheck = 1
                 txtDepartureMinute.BackColor = Color.Green
@@ -84,7 +85,7 @@ Public Class frmNewFlight
             AdFormMsgBox = 1
             txtArrivalHour.BackColor = Color.Red
         Else
-            If CDbl(txtArrivalHour.Text) < 0 Or CDbl(txtArrivalHour.Text) > 23 Then
+            If Not (txtArrivalHour.Text Like "#" Or txtArrivalHour.Text Like "##") OrElse (CDbl(txtArrivalHour.Text) < 0 Or CDbl(txtArrivalHour.Text) > 23) Then
                 MsgBox("Arrival Hour must be between 00 and 23", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
                 TimeCheck = 1
                 txtArrivalHour.BackColor = Color.Green
@@ -97,7 +98,7 @@ Public Class frmNewFlight
             AdFormMsgBox = 1
             txtArrivalMinute.BackColor = Color.Red
         Else
-            If CDbl(txtArrivalMinute.Text) < 0 Or CDbl(txtArrivalMinute.Text) > 59 Then
+            If Not (txtArrivalMinute.Text Like "#" Or txtArrivalMinute.Text Like "##") OrElse (CDbl(txtArrivalMinute.Text) < 0 Or CDbl(txtArrivalMinute.Text) > 59) Then
                 MsgBox("Arrival Minute must be between 00 and 59", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
                 TimeCheck = 1
                 txtArrivalMinute.BackColor = Color.Green
@@ -134,6 +135,7 @@ Public Class frmNewFlight
         ' Single quotes in user text are doubled to keep the SQL literals closed. FlightRule and
         ' the times come from the code, not straight from a text box.
         rsRecordset.Open("INSERT INTO LogBook (FlightRegistry, Aircraft, FlightRule, DepartureAirport, DepartureFuel, DepartureTime, ArrivalAirport, ArrivalFuel, ArrivalTime, FlightDescription) VALUES ('" & FlightRegistry & "', '" & Replace(cboAircraft.SelectedItem.ToString(), "'", "''") & "','" & FlightRule & "', '" & Replace(txtDepartureAirport.Text, "'", "''") & "', '" & Replace(txtDepartureFuel.Text, "'", "''") & "', '" & DepartureTime & "', '" & Replace(txtArrivalAirport.Text, "'", "''") & "','" & Replace(txtArrivalFuel.Text, "'", "''") & "', '" & ArrivalTime & "', '" & Replace(txtFlightDescription.Text, "'", "''") & "')", ActiveConnection, 3, 3)
+        ActiveConnection.Close()
         ' Tells the logbook form that its list is out of date.
         frmLogBook.lblClickHereToUpdate.Visible = True
         Me.Close()
@@ -156,6 +158,7 @@ Public Class frmNewFlight
         If rsRecordset.EOF Then
             MsgBox("Please Register at least one Aircraft", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
             rsRecordset.Close()
+            ActiveConnection.Close()
             Me.Close()
             Exit Sub
         End If

@@ -48,9 +48,11 @@ Public Class ChangeFlightTest
         Assert.Equal(Color.Red, form.txtDepartureFuel.BackColor)
         Assert.Equal(Color.Green, form.txtArrivalHour.BackColor)
         form.txtDepartureFuel.Text = "9000"
+        form.txtDepartureMinute.Text = "half"
         form.cmdSaveChanges.PerformClick()
         Assert.Equal(Color.White, form.txtDepartureFuel.BackColor)
-        Assert.Equal(3, Messages.Count)
+        Assert.Equal(Color.Green, form.txtDepartureMinute.BackColor)
+        Assert.Equal({"Departure Minute must be between 00 and 59", "Arrival Hour must be between 00 and 23"}, Messages.Skip(2))
         Assert.Equal(before, Query("SELECT * FROM LogBook"))
         Assert.True(form.Visible)
     End Sub

@@ -78,6 +78,13 @@ Public Class NewFlightTest
         Assert.Equal({"Departure Hour must be between 00 and 23", "Departure Minute must be between 00 and 59", "Arrival Minute must be between 00 and 59"}, Messages)
         Assert.All({form.txtDepartureHour, form.txtDepartureMinute, form.txtArrivalMinute}, Sub(field) Assert.Equal(Color.Green, field.BackColor))
         Assert.Equal(Color.White, form.txtArrivalHour.BackColor)
+        form.txtDepartureHour.Text = "9"
+        form.txtDepartureMinute.Text = "5"
+        form.txtArrivalHour.Text = "nine"
+        form.txtArrivalMinute.Text = "59"
+        form.cmdRecordLog.PerformClick()
+        Assert.Equal("Arrival Hour must be between 00 and 23", Messages.Last())
+        Assert.Equal(Color.Green, form.txtArrivalHour.BackColor)
         Assert.Empty(Query("SELECT * FROM LogBook"))
         Assert.True(form.Visible)
     End Sub
