@@ -23,10 +23,8 @@ Public Class frmLogBook
 
         ' Uses the current row, not e.RowIndex, so double-clicking a header still picks the
         ' selected row.
-        Dim n As Object = DataGridView1.CurrentRow.Index
-
         ' Set before frmChangeFlight is shown.
-        FlightRegistry = DataGridView1.Item("Flight Registry", n).Value
+        FlightRegistry = DataGridView1.Item("Flight Registry", DataGridView1.CurrentRow.Index).Value
 
         frmChangeFlight.Show()
 
@@ -58,13 +56,13 @@ Public Class frmLogBook
 
         Dim DataCon = CreateObject("ADODB.Connection")
         Dim ObjRS = CreateObject("ADODB.Recordset")
-        Dim Cow As Object = 0
-        Dim DateTime1 As Date
-        Dim DateTime2 As Date
-        Dim TotalIFRTime As Object = TimeSpan.Zero, TotalVFRIFRTime
-        Dim TotalVFRTime2
-        Dim TotalIFRtime2 As Object = 0
-        Dim TotalVFRIFRTime2 As Object = TimeSpan.Zero
+        Dim Row As Object = 0
+        Dim DepartureTime As Date
+        Dim ArrivalTime As Date
+        Dim TotalIFRTime As Object = TimeSpan.Zero, FlightTime
+        Dim TotalFlightTime
+        Dim TotalFuel As Object = 0
+        Dim TotalVFRTime As Object = TimeSpan.Zero
 
         DataCon.Open("Provider = Microsoft.Jet.OLEDB.4.0; Data Source = C:\FS Logbook\FSLogbook.mdb")
         ' 3, 3 are adOpenStatic and adLockOptimistic.
@@ -91,33 +89,33 @@ Public Class frmLogBook
 
         Do
 
-            DateTime2 = ObjRS("ArrivalTime").Value
-            DateTime1 = ObjRS("DepartureTime").Value
+            ArrivalTime = ObjRS("ArrivalTime").Value
+            DepartureTime = ObjRS("DepartureTime").Value
 
-            TotalVFRIFRTime = DateTime2 - DateTime1
+            FlightTime = ArrivalTime - DepartureTime
 
             DataGridView1.Rows.Add()
 
-            DataGridView1.Item("Flight Registry", Cow).Value = ObjRS("FlightRegistry").Value
-            DataGridView1.Item("Flight Rule", Cow).Value = ObjRS("FlightRule").Value
-            DataGridView1.Item("Aircraft", Cow).Value = ObjRS("Aircraft").Value
-            DataGridView1.Item("Departure Data", Cow).Value = ObjRS("DepartureTime").Value
-            DataGridView1.Item("Departure Airport", Cow).Value = ObjRS("DepartureAirport").Value
-            DataGridView1.Item("Arrival Data", Cow).Value = ObjRS("ArrivalTime").Value
-            DataGridView1.Item("Arrival Airport", Cow).Value = ObjRS("ArrivalAirport").Value
+            DataGridView1.Item("Flight Registry", Row).Value = ObjRS("FlightRegistry").Value
+            DataGridView1.Item("Flight Rule", Row).Value = ObjRS("FlightRule").Value
+            DataGridView1.Item("Aircraft", Row).Value = ObjRS("Aircraft").Value
+            DataGridView1.Item("Departure Data", Row).Value = ObjRS("DepartureTime").Value
+            DataGridView1.Item("Departure Airport", Row).Value = ObjRS("DepartureAirport").Value
+            DataGridView1.Item("Arrival Data", Row).Value = ObjRS("ArrivalTime").Value
+            DataGridView1.Item("Arrival Airport", Row).Value = ObjRS("ArrivalAirport").Value
             ' Shown as whole hours and unpadded minutes, so 1 day 2 h 5 min gives "26:5".
-            DataGridView1.Item("Flight Time", Cow).Value = TotalVFRIFRTime.Days * 24 + TotalVFRIFRTime.Hours & ":" & TotalVFRIFRTime.Minutes
+            DataGridView1.Item("Flight Time", Row).Value = FlightTime.Days * 24 + FlightTime.Hours & ":" & FlightTime.Minutes
             ' Each fuel reading is truncated before subtracting, so 50.7 and 20.2 give 30.
-            DataGridView1.Item("Fuel Spent", Cow).Value = Int(ObjRS("DepartureFuel").Value) - Int(ObjRS("ArrivalFuel").Value)
+            DataGridView1.Item("Fuel Spent", Row).Value = Int(ObjRS("DepartureFuel").Value) - Int(ObjRS("ArrivalFuel").Value)
             DataGridView1.AutoResizeColumns()
 
-            If IsDBNull(TotalVFRTime2) Then
+            If IsDBNull(TotalFlightTime) Then
 
-                TotalVFRTime2 = TotalVFRIFRTime
+                TotalFlightTime = FlightTime
 
             Else
 
-                TotalVFRTime2 = TotalVFRTime2 + TotalVFRIFRTime
+                TotalFlightTime = TotalFlightTime + FlightTime
 
             End If
 
@@ -129,31 +127,31 @@ Public Class frmLogBook
 
                     If IsDBNull(TotalIFRTime) Then
 
-                        TotalIFRTime = TotalVFRIFRTime
+                        TotalIFRTime = FlightTime
 
                     Else
 
-                        TotalIFRTime = TotalIFRTime + TotalVFRIFRTime
+                        TotalIFRTime = TotalIFRTime + FlightTime
 
                     End If
                 Case "VFR"
-                    If IsDBNull(TotalVFRIFRTime2) Then
+                    If IsDBNull(TotalVFRTime) Then
 
-                        TotalVFRIFRTime2 = TotalVFRIFRTime
+                        TotalVFRTime = FlightTime
 
                     Else
 
-                        TotalVFRIFRTime2 = TotalVFRIFRTime2 + TotalVFRIFRTime
+                        TotalVFRTime = TotalVFRTime + FlightTime
 
                     End If
 
             End Select
 
             ' Adds the truncated value from the grid cell, so the fuel total matches the column.
-            TotalIFRtime2 = TotalIFRtime2 + DataGridView1.Item("Fuel Spent", Cow).Value
+            TotalFuel = TotalFuel + DataGridView1.Item("Fuel Spent", Row).Value
 
             ObjRS.MoveNext()
-            Cow = Cow + 1
+            Row = Row + 1
 
         Loop Until ObjRS.EOF
 
@@ -161,11 +159,11 @@ Public Class frmLogBook
         DataCon.Close()
 
         ' One landing is counted for each logged flight.
-        txtTotalLandings.Text = Cow
-        txtTotalFlightHours.Text = TotalVFRTime2.Days * 24 + TotalVFRTime2.Hours & ":" & TotalVFRTime2.Minutes
+        txtTotalLandings.Text = Row
+        txtTotalFlightHours.Text = TotalFlightTime.Days * 24 + TotalFlightTime.Hours & ":" & TotalFlightTime.Minutes
         txtTotalIFRFlightHours.Text = TotalIFRTime.Days * 24 + TotalIFRTime.Hours & ":" & TotalIFRTime.Minutes
-        txtTotalVFRFlightHours.Text = TotalVFRIFRTime2.Days * 24 + TotalVFRIFRTime2.Hours & ":" & TotalVFRIFRTime2.Minutes
-        txtTotalFuel.Text = TotalIFRtime2
+        txtTotalVFRFlightHours.Text = TotalVFRTime.Days * 24 + TotalVFRTime.Hours & ":" & TotalVFRTime.Minutes
+        txtTotalFuel.Text = TotalFuel
 
     End Sub
 
