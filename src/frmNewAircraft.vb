@@ -1,26 +1,26 @@
 Public Class frmNewAircraft
     'Aircraft Edition
     Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
-        Dim Cone, RS, VLidos, RS2 As Object
+        Dim Connection, RS, BlankFields, RS2 As Object
 
-        Cone = CreateObject("ADODB.Connection")
+        Connection = CreateObject("ADODB.Connection")
         RS = CreateObject("ADODB.Recordset")
         RS2 = CreateObject("ADODB.Recordset")
 
         ' Stays 0 only if every field passes; all four checks run before exiting so every empty
         ' field turns red together.
-        VLidos = 0
+        BlankFields = 0
 
         'Checks if all fields are filled
         If txtAircraft.Text = "" Then
-            VLidos = 1
+            BlankFields = 1
             txtAircraft.BackColor = Color.Red
         Else
             txtAircraft.BackColor = Color.White
         End If
 
         If txtManufacturer.Text = "" Then
-            VLidos = 1
+            BlankFields = 1
             txtManufacturer.BackColor = Color.Red
         Else
             txtManufacturer.BackColor = Color.White
@@ -29,7 +29,7 @@ Public Class frmNewAircraft
         ' SelectedIndex is -1 when nothing or unlisted text is chosen; 5 is the last of the six
         ' items, so adding counts means raising this bound.
         If cboNumberofEngines.SelectedIndex < 0 Or cboNumberofEngines.SelectedIndex > 5 Then
-            VLidos = 1
+            BlankFields = 1
             cboNumberofEngines.BackColor = Color.Red
         Else
             cboNumberofEngines.BackColor = Color.White
@@ -38,32 +38,32 @@ Public Class frmNewAircraft
         ' Valid indexes are 0 to 4 for the five engine types; keep this bound in step with the
         ' list.
         If cboEngineType.SelectedIndex < 0 Or cboEngineType.SelectedIndex > 4 Then
-            VLidos = 1
+            BlankFields = 1
             cboEngineType.BackColor = Color.Red
         Else
             cboEngineType.BackColor = Color.White
         End If
 
-        If VLidos = 1 Then
+        If BlankFields = 1 Then
             MsgBox("Please fill the blank fields", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
             Exit Sub
         End If
 
         'Open Connection
-        Cone.Open("Provider = Microsoft.Jet.OLEDB.4.0; Data Source = C:\FS Logbook\FSLogbook.mdb")
+        Connection.Open("Provider = Microsoft.Jet.OLEDB.4.0; Data Source = C:\FS Logbook\FSLogbook.mdb")
 
         'Check if aircraft already exist
-        RS2.Open("SELECT Name FROM Aircrafts WHERE Name = '" & Replace(txtAircraft.Text, "'", "''") & "'", Cone, 3, 3)
+        RS2.Open("SELECT Name FROM Aircrafts WHERE Name = '" & Replace(txtAircraft.Text, "'", "''") & "'", Connection, 3, 3)
         If RS2.EOF = False Then
             MsgBox("Aircraft already exist!", MsgBoxStyle.Critical, "FS Logbook Assitent")
-            Cone.Close()
+            Connection.Close()
             Exit Sub
         End If
 
         ' Doubled quotes keep each SQL literal closed when a value contains an apostrophe.
         RS.Open("INSERT INTO Aircrafts (Name, Manufacture, NumberofEngine, EngineType) " & _
-                "VALUES ('" & Replace(txtAircraft.Text, "'", "''") & "','" & Replace(txtManufacturer.Text, "'", "''") & "','" & Replace(cboNumberofEngines.Text, "'", "''") & "','" & Replace(cboEngineType.Text, "'", "''") & "');", Cone, 3, 3)
-        Cone.Close()
+                "VALUES ('" & Replace(txtAircraft.Text, "'", "''") & "','" & Replace(txtManufacturer.Text, "'", "''") & "','" & Replace(cboNumberofEngines.Text, "'", "''") & "','" & Replace(cboEngineType.Text, "'", "''") & "');", Connection, 3, 3)
+        Connection.Close()
 
         ' Closing raises FormClosing, which shows frmFSLogbook again.
         Me.Close()

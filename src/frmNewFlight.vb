@@ -10,12 +10,12 @@ Public Class frmNewFlight
         Dim DepartureTime, ArrivalTime As Date
         Dim FlightRule As Object
         Dim ActiveConnection, rsRecordset As Object
-        Dim AdFormMsgBox, TimeCheck As Object
+        Dim BlankFields, TimeCheck As Object
 
         ActiveConnection = CreateObject("ADODB.Connection")
         rsRecordset = CreateObject("ADODB.Recordset")
         FlightRule = "VFR"
-        AdFormMsgBox = 0
+        BlankFields = 0
         TimeCheck = 0
 
         ' FlightRule starts as VFR, so it stays VFR if neither button is checked.
@@ -25,21 +25,21 @@ Public Class frmNewFlight
         ' A negative index means no list item is chosen, so typed text that matches no aircraft
         ' counts as blank.
         If cboAircraft.SelectedIndex < 0 Then
-            AdFormMsgBox = 1
+            BlankFields = 1
             cboAircraft.BackColor = Color.Red
         Else
             cboAircraft.BackColor = Color.White
         End If
 
         If txtDepartureAirport.Text = "" Then
-            AdFormMsgBox = 1
+            BlankFields = 1
             txtDepartureAirport.BackColor = Color.Red
         Else
             txtDepartureAirport.BackColor = Color.White
         End If
 
         If txtDepartureHour.Text = "" Then
-            AdFormMsgBox = 1
+            BlankFields = 1
             txtDepartureHour.BackColor = Color.Red
         Else
             ' The blank check runs first, and text that is not one or two digits is out of range,
@@ -55,7 +55,7 @@ Public Class frmNewFlight
         End If
 
         If txtDepartureMinute.Text = "" Then
-            AdFormMsgBox = 1
+            BlankFields = 1
             txtDepartureMinute.BackColor = Color.Red
         Else
             If Not (txtDepartureMinute.Text Like "#" Or txtDepartureMinute.Text Like "##") OrElse (CDbl(txtDepartureMinute.Text) < 0 Or CDbl(txtDepartureMinute.Text) > 59) Then
@@ -68,21 +68,21 @@ Public Class frmNewFlight
         End If
 
         If txtDepartureFuel.Text = "" Then
-            AdFormMsgBox = 1
+            BlankFields = 1
             txtDepartureFuel.BackColor = Color.Red
         Else
             txtDepartureFuel.BackColor = Color.White
         End If
 
         If txtArrivalAirport.Text = "" Then
-            AdFormMsgBox = 1
+            BlankFields = 1
             txtArrivalAirport.BackColor = Color.Red
         Else
             txtArrivalAirport.BackColor = Color.White
         End If
 
         If txtArrivalHour.Text = "" Then
-            AdFormMsgBox = 1
+            BlankFields = 1
             txtArrivalHour.BackColor = Color.Red
         Else
             If Not (txtArrivalHour.Text Like "#" Or txtArrivalHour.Text Like "##") OrElse (CDbl(txtArrivalHour.Text) < 0 Or CDbl(txtArrivalHour.Text) > 23) Then
@@ -95,7 +95,7 @@ Public Class frmNewFlight
         End If
 
         If txtArrivalMinute.Text = "" Then
-            AdFormMsgBox = 1
+            BlankFields = 1
             txtArrivalMinute.BackColor = Color.Red
         Else
             If Not (txtArrivalMinute.Text Like "#" Or txtArrivalMinute.Text Like "##") OrElse (CDbl(txtArrivalMinute.Text) < 0 Or CDbl(txtArrivalMinute.Text) > 59) Then
@@ -108,7 +108,7 @@ Public Class frmNewFlight
         End If
 
         If txtArrivalFuel.Text = "" Then
-            AdFormMsgBox = 1
+            BlankFields = 1
             txtArrivalFuel.BackColor = Color.Red
         Else
             txtArrivalFuel.BackColor = Color.White
@@ -117,7 +117,7 @@ Public Class frmNewFlight
 
         ' Blank fields are reported before time ranges. The range messages were already shown
         ' during the checks, so a bad time only stops the save here.
-        If AdFormMsgBox = 1 Then
+        If BlankFields = 1 Then
             MsgBox("Please fill the blank fields", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
             Exit Sub
         End If
@@ -142,7 +142,7 @@ Public Class frmNewFlight
 
     End Sub
 
-    Private Sub frmLogbook_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNewFlight_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ActiveConnection, rsRecordset, rsRecordset2 As Object
         Dim AircraftName As Object
 
@@ -164,11 +164,11 @@ Public Class frmNewFlight
         End If
 
 ' The EOF check above ensures at least one row, so this loop reads every Name in order.
-Revert2:
+ReadAircraft:
         AircraftName = rsRecordset.Fields("Name").Value
         cboAircraft.Items.Add(AircraftName)
         rsRecordset.MoveNext()
-        If Not rsRecordset.EOF Then GoTo Revert2
+        If Not rsRecordset.EOF Then GoTo ReadAircraft
 
         rsRecordset.Close()
 
