@@ -103,7 +103,7 @@ Public Class frmChangeFlight
         Dim aRecordSet As Object
         Dim TempFlightRule As Object
         Dim TempTestValues As Object
-        Dim TempTestValues2 As Object
+        Dim TempTestTimes As Object
         Dim TempDepartureDate As Date
         Dim TempArrivalDate As Date
 
@@ -113,7 +113,7 @@ Public Class frmChangeFlight
         ' VFR is saved if neither radio button is checked.
         TempFlightRule = "VFR"
         TempTestValues = 0
-        TempTestValues2 = 0
+        TempTestTimes = 0
 
         '-> Get the Flight Rule
         If rdoVFR.Checked = True Then TempFlightRule = "VFR"
@@ -150,7 +150,7 @@ Public Class frmChangeFlight
         ElseIf Not (txtDepartureHour.Text Like "#" Or txtDepartureHour.Text Like "##") OrElse (CDbl(txtDepartureHour.Text) < 0 Or CDbl(txtDepartureHour.Text) > 23) Then
 
             MsgBox("Departure Hour must be between 00 and 23", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
-            TempTestValues2 = 1
+            TempTestTimes = 1
             txtDepartureHour.BackColor = Color.Green
 
         Else
@@ -167,7 +167,7 @@ Public Class frmChangeFlight
         ElseIf Not (txtDepartureMinute.Text Like "#" Or txtDepartureMinute.Text Like "##") OrElse (CDbl(txtDepartureMinute.Text) < 0 Or CDbl(txtDepartureMinute.Text) > 59) Then
 
             MsgBox("Departure Minute must be between 00 and 59", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
-            TempTestValues2 = 1
+            TempTestTimes = 1
             txtDepartureMinute.BackColor = Color.Green
 
         Else
@@ -206,7 +206,7 @@ Public Class frmChangeFlight
         ElseIf Not (txtArrivalHour.Text Like "#" Or txtArrivalHour.Text Like "##") OrElse (CDbl(txtArrivalHour.Text) < 0 Or CDbl(txtArrivalHour.Text) > 23) Then
 
             MsgBox("Arrival Hour must be between 00 and 23", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
-            TempTestValues2 = 1
+            TempTestTimes = 1
             txtArrivalHour.BackColor = Color.Green
 
         Else
@@ -223,7 +223,7 @@ Public Class frmChangeFlight
         ElseIf Not (txtArrivalMinute.Text Like "#" Or txtArrivalMinute.Text Like "##") OrElse (CDbl(txtArrivalMinute.Text) < 0 Or CDbl(txtArrivalMinute.Text) > 59) Then
 
             MsgBox("Arrival Minute must be between 00 and 59", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
-            TempTestValues2 = 1
+            TempTestTimes = 1
             txtArrivalMinute.BackColor = Color.Green
 
         Else
@@ -249,7 +249,7 @@ Public Class frmChangeFlight
             MsgBox("Please fill the blank fields", MsgBoxStyle.Exclamation, "FS Logbook Assitent")
             Exit Sub
 
-        ElseIf TempTestValues2 = 1 Then
+        ElseIf TempTestTimes = 1 Then
 
             Exit Sub
 
