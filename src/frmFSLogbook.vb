@@ -14,14 +14,14 @@ Public Class frmFSLogbook
     Private Sub frmFSLogbook_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Untyped variables are late-bound COM objects.
-        Dim fso, cat, cn, cn1, newfolder
+        Dim fso, cat, cn, cn1
 
         fso = CreateObject("Scripting.FileSystemObject")
 
         ' The folder must exist before the catalog creates the database file inside it.
         If fso.FolderExists("C:\FS Logbook") Then
             'Do Nothing
-        Else : newfolder = fso.CreateFolder("C:\FS Logbook")
+        Else : fso.CreateFolder("C:\FS Logbook")
         End If
  
         ' The database is built only when the file is missing, so an existing file is never given
